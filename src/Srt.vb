@@ -101,6 +101,15 @@ Partial Public Class Srt
     mLine2 = Line2
   End Sub
 
+  Public Sub SetTimeIn(ByVal H As Integer, ByVal M As Integer, ByVal S As Integer, ByVal Ms As Integer)
+    ' The time of day on 1 Jan 2000, the day XPosInTimeline counts from.
+    TimeIn = New Date(2000, 1, 1, H, M, S, Ms)
+  End Sub
+
+  Public Sub SetTimeOut(ByVal H As Integer, ByVal M As Integer, ByVal S As Integer, ByVal Ms As Integer)
+    TimeOut = New Date(2000, 1, 1, H, M, S, Ms)
+  End Sub
+
   Public Function ParseTime(ByVal S As String) As Boolean
     Try
       ' "00:01:02,500 --> 00:01:04,000" splits into eight parts: 00, 01, 02, 500, 00, 01, 04, 000.
