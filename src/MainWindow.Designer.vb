@@ -64,7 +64,7 @@ Partial Class MainWindow
         Me.toolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnOpen, Me.btnSave, Me.toolStripSeparator1, Me.lblMove, Me.txtMove, Me.btnMove, Me.toolStripSeparator2, Me.lblShift, Me.txtShift, Me.btnEarlier, Me.btnLater, Me.toolStripSeparator3, Me.lblScale, Me.txtScale, Me.btnScaleUp, Me.btnScaleDown, Me.toolStripSeparator4, Me.lblZoom, Me.cboZoom})
         Me.toolStrip.Location = New System.Drawing.Point(0, 0)
         Me.toolStrip.Name = "toolStrip"
-        Me.toolStrip.Size = New System.Drawing.Size(784, 25)
+        Me.toolStrip.Size = New System.Drawing.Size(900, 25)
         Me.toolStrip.TabIndex = 0
         '
         'btnOpen
@@ -95,7 +95,7 @@ Partial Class MainWindow
         'txtMove
         '
         Me.txtMove.Name = "txtMove"
-        Me.txtMove.Size = New System.Drawing.Size(60, 25)
+        Me.txtMove.Size = New System.Drawing.Size(70, 25)
         Me.txtMove.Text = "0"
         '
         'btnMove
@@ -190,7 +190,7 @@ Partial Class MainWindow
         Me.lvCaptions.HideSelection = False
         Me.lvCaptions.Location = New System.Drawing.Point(0, 25)
         Me.lvCaptions.Name = "lvCaptions"
-        Me.lvCaptions.Size = New System.Drawing.Size(784, 431)
+        Me.lvCaptions.Size = New System.Drawing.Size(900, 431)
         Me.lvCaptions.TabIndex = 1
         Me.lvCaptions.UseCompatibleStateImageBehavior = False
         Me.lvCaptions.View = System.Windows.Forms.View.Details
@@ -226,7 +226,7 @@ Partial Class MainWindow
         Me.picTimeline.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.picTimeline.Location = New System.Drawing.Point(0, 456)
         Me.picTimeline.Name = "picTimeline"
-        Me.picTimeline.Size = New System.Drawing.Size(784, 60)
+        Me.picTimeline.Size = New System.Drawing.Size(900, 60)
         Me.picTimeline.TabIndex = 2
         Me.picTimeline.TabStop = False
         '
@@ -235,7 +235,7 @@ Partial Class MainWindow
         Me.hsbTimeline.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.hsbTimeline.Location = New System.Drawing.Point(0, 516)
         Me.hsbTimeline.Name = "hsbTimeline"
-        Me.hsbTimeline.Size = New System.Drawing.Size(784, 17)
+        Me.hsbTimeline.Size = New System.Drawing.Size(900, 17)
         Me.hsbTimeline.TabIndex = 3
         '
         'statusStrip
@@ -243,7 +243,7 @@ Partial Class MainWindow
         Me.statusStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.lblWidest})
         Me.statusStrip.Location = New System.Drawing.Point(0, 533)
         Me.statusStrip.Name = "statusStrip"
-        Me.statusStrip.Size = New System.Drawing.Size(784, 22)
+        Me.statusStrip.Size = New System.Drawing.Size(900, 22)
         Me.statusStrip.TabIndex = 4
         '
         'lblWidest
@@ -253,6 +253,7 @@ Partial Class MainWindow
         '
         'dlgOpen
         '
+        Me.dlgOpen.CheckFileExists = False
         Me.dlgOpen.Filter = "SRT files (*.srt)|*.srt|All files (*.*)|*.*"
         '
         'dlgSave
@@ -264,7 +265,7 @@ Partial Class MainWindow
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(784, 555)
+        Me.ClientSize = New System.Drawing.Size(900, 555)
         Me.Controls.Add(Me.lvCaptions)
         Me.Controls.Add(Me.picTimeline)
         Me.Controls.Add(Me.hsbTimeline)

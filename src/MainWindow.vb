@@ -81,12 +81,13 @@ Public Class MainWindow
 	End Sub
 
 	Private Sub RefreshTimeline()
-		' The scroll bar counts pixels and opens at the last caption.
+		' The scroll bar counts pixels and opens with the last caption in the middle.
 		Dim Last As Integer = 0
 		If mSrts.Count > 0 Then Last = CInt(mSrts(mSrts.Count - 1).XPosInTimeline)
-		hsbTimeline.LargeChange = Math.Max(1, picTimeline.Width)
-		hsbTimeline.Maximum = Last + hsbTimeline.LargeChange
-		hsbTimeline.Value = Last
+		Dim Width As Integer = Math.Max(1, picTimeline.Width)
+		hsbTimeline.Maximum = Last + Width
+		hsbTimeline.LargeChange = Width
+		hsbTimeline.Value = Math.Max(0, Last - Width \ 2)
 		picTimeline.Invalidate()
 	End Sub
 

@@ -129,11 +129,11 @@ Public Class JobTests
   <Fact>
   Public Sub ZoomMovesTheTimeline()
     Using Window As MainWindow = OpenWindow()
-      ' The timeline opens at the last caption, 60 s times the zoom.
+      ' The timeline scrolls as far as the last caption, 60 s times the zoom.
       Window.cboZoom.SelectedItem = "20"
-      Assert.Equal(1200, Window.hsbTimeline.Value)
+      Assert.Equal(1200, Window.hsbTimeline.Maximum - Window.hsbTimeline.LargeChange)
       Window.cboZoom.SelectedItem = "10"
-      Assert.Equal(600, Window.hsbTimeline.Value)
+      Assert.Equal(600, Window.hsbTimeline.Maximum - Window.hsbTimeline.LargeChange)
     End Using
   End Sub
 
