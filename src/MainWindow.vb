@@ -81,13 +81,15 @@ Public Class MainWindow
 	End Sub
 
 	Private Sub RefreshTimeline()
-		' The scroll bar counts pixels and opens with the last caption in the middle.
+		' The scroll bar counts pixels and opens with the last caption in the middle. It reaches below
+		' 0 when captions are moved before 00:00:00.
 		Dim Last As Integer = 0
 		If mSrts.Count > 0 Then Last = CInt(mSrts(mSrts.Count - 1).XPosInTimeline)
 		Dim Width As Integer = Math.Max(1, picTimeline.Width)
+		hsbTimeline.Minimum = Math.Min(0, Last)
 		hsbTimeline.Maximum = Last + Width
 		hsbTimeline.LargeChange = Width
-		hsbTimeline.Value = Math.Max(0, Last - Width \ 2)
+		hsbTimeline.Value = Math.Max(hsbTimeline.Minimum, Last - Width \ 2)
 		picTimeline.Invalidate()
 	End Sub
 

@@ -86,7 +86,7 @@ Public Class SrtCollection
         Return False
       End If
     Catch ex As Exception
-      ' ErrorDescription stays empty on an exception.
+      ErrorDescription = ex.Message
       Return False
     End Try
   End Function
@@ -100,13 +100,13 @@ Public Class SrtCollection
     For i As Integer = 0 To Lines.Count - 1
       If Lines(i) = "" Then
         ' A caption is built only once the block holds an index, a time line and at least one text
-        ' line.
+        ' line. A shorter block is dropped.
         If TempList.Count > 2 Then
           Dim NewSrt As Srt = New Srt
           ' One bad block stops the load, but captions added before it stay in the collection.
           If NewSrt.Parse(TempList) Then Add(NewSrt) Else Return False
-          TempList = New List(Of String)()
         End If
+        TempList = New List(Of String)()
       Else
         TempList.Add(Lines(i))
       End If

@@ -33,6 +33,10 @@ Public Class JobTests
       Assert.Equal(2, Window.lvCaptions.Items.Count)
       Assert.Equal("1|00:00:01,000|00:00:03,500|2500|Hello", Row(Window, 0))
       Assert.Equal("2|00:01:00,000|00:01:02,000|2000|First line Second line", Row(Window, 1))
+      ' A block with no text is dropped and does not run into the next one.
+      Window.OpenFile(WriteFile("5" & vbCrLf & "00:00:00,100 --> 00:00:00,900" & vbCrLf & vbCrLf & TwoCaptions))
+      Assert.Equal(2, Window.lvCaptions.Items.Count)
+      Assert.Equal("1|00:00:01,000|00:00:03,500|2500|Hello", Row(Window, 0))
     End Using
   End Sub
 
@@ -89,6 +93,12 @@ Public Class JobTests
   Public Sub MoveByMilliseconds()
     Using Window As MainWindow = OpenWindow()
       Window.txtMove.Text = "-1500"
+      Window.btnMove.PerformClick()
+      Assert.Equal("2|00:00:58,500|00:01:00,500|2000|First line Second line", Row(Window, 1))
+      ' Far before 00:00:00 and back again, past the timeline's width.
+      Window.txtMove.Text = "-200000"
+      Window.btnMove.PerformClick()
+      Window.txtMove.Text = "200000"
       Window.btnMove.PerformClick()
       Assert.Equal("2|00:00:58,500|00:01:00,500|2000|First line Second line", Row(Window, 1))
     End Using
