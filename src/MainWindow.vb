@@ -85,11 +85,11 @@ Public Class MainWindow
 		' 0 when captions are moved before 00:00:00.
 		Dim Last As Integer = 0
 		If mSrts.Count > 0 Then Last = CInt(mSrts(mSrts.Count - 1).XPosInTimeline)
-		Dim Width As Integer = Math.Max(1, picTimeline.Width)
+		Dim TimelineWidth As Integer = Math.Max(1, picTimeline.Width)
 		hsbTimeline.Minimum = Math.Min(0, Last)
-		hsbTimeline.Maximum = Last + Width
-		hsbTimeline.LargeChange = Width
-		hsbTimeline.Value = Math.Max(hsbTimeline.Minimum, Last - Width \ 2)
+		hsbTimeline.Maximum = Last + TimelineWidth
+		hsbTimeline.LargeChange = TimelineWidth
+		hsbTimeline.Value = Math.Max(hsbTimeline.Minimum, Last - TimelineWidth \ 2)
 		picTimeline.Invalidate()
 	End Sub
 
